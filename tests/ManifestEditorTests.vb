@@ -68,8 +68,12 @@ Public Class ManifestEditorTests
 
     <Fact>
     Public Sub A_build_is_detected_and_its_manifest_rewritten()
+        ' The file that the sound-card stand-in, stubs/asoundrc, writes what is played to.
+        Const played = "/tmp/WindowsApplication1-sound.raw"
+        File.Delete(played)
         StartEditor()
         Dim manifest = Build("HelloPurr")
+        Assert.True(Pump(Function() File.Exists(played) AndAlso New FileInfo(played).Length > 0))
 
         Dim lines = File.ReadAllLines(manifest)
         Dim application = Array.FindIndex(lines, Function(line) line.Contains("<application"))
@@ -93,5 +97,114 @@ Public Class ManifestEditorTests
 
         editor.BTN_show_help_on_startup.PerformClick()
         Assert.True(help.CHK_show_help_screen_on_startup.Checked)
+
+        help.Close()
+        editor.Help_instructions_ToolStripMenuItem.PerformClick()
+        Assert.True(Global.WindowsApplication1.My.MyProject.Forms.FRM_help.Visible)
+    End Sub
+
+    <Fact>
+    Public Sub Changed_options_rewrite_the_loaded_manifest()
+        StartEditor()
+        Dim manifest = Build("HelloPurr")
+
+        editor.LISTBOX_theme_name.SelectedIndex = 1
+        editor.OPTBTN_theme_notitlebar_fullscreen.PerformClick()
+        Raise(editor.CHKBOX_allow_debug, "OnClick", EventArgs.Empty)
+        Raise(editor.CHKBOX_large_display_support, "OnClick", EventArgs.Empty)
+        Assert.Contains("android:debuggable=""true""", ApplicationLine(manifest))
+        Assert.Contains("Theme.Light.NoTitleBar.Fullscreen""", ApplicationLine(manifest))
+        Assert.DoesNotContain("<supports-screens", File.ReadAllText(manifest))
+
+        Raise(editor.CHKBOX_large_display_support, "OnClick", EventArgs.Empty)
+        Assert.Equal(1, File.ReadAllLines(manifest).Count(Function(line) line.Contains("<supports-screens")))
+    End Sub
+
+    <Fact>
+    Public Sub A_typed_label_is_written_on_Enter_and_remembered_for_the_same_APK()
+        StartEditor()
+        Dim manifest = Build("HelloPurr")
+        Dim enter As New KeyPressEventArgs(Chr(13))
+
+        editor.TEXTBOX_app_label.Text = ""
+        Raise(editor.TEXTBOX_app_label, "OnKeyPress", enter)
+        Assert.Contains("android:label=""HelloPurr""", ApplicationLine(manifest))
+
+        editor.TEXTBOX_app_label.Text = "Purr Deluxe"
+        Raise(editor.TEXTBOX_app_label, "OnKeyPress", enter)
+        Assert.Contains("android:label=""Purr Deluxe""", ApplicationLine(manifest))
+
+        File.Delete(manifest)
+        Assert.True(Pump(Function() editor.LBL_apk_being_built.Text = "(None Available)"))
+        manifest = Build("HelloPurr")
+        Assert.Equal("Purr Deluxe", editor.TEXTBOX_app_label.Text)
+        Assert.Contains("android:label=""Purr Deluxe""", ApplicationLine(manifest))
+
+        File.Delete(manifest)
+        Assert.True(Pump(Function() editor.LBL_apk_being_built.Text = "(None Available)"))
+        Assert.Contains("android:label=""Other""", ApplicationLine(Build("Other")))
+    End Sub
+
+    <Fact>
+    Public Sub A_hand_edit_is_written_and_the_options_reapplied()
+        settings.CHK_show_advanced_options = True
+        StartEditor()
+        Dim manifest = Build("HelloPurr")
+
+        editor.TEXTBOX_AndroidManifestxml.Text = editor.TEXTBOX_AndroidManifestxml.Text.Replace("  <application", "  <uses-permission android:name=""android.permission.CAMERA"" />" & vbLf & "  <application android:label=""Hand""")
+        Assert.True(editor.PNL_update_manifest.Visible)
+        editor.BTN_update_manifest.PerformClick()
+
+        Assert.Contains("<uses-permission android:name=""android.permission.CAMERA"" />", File.ReadAllText(manifest))
+        Assert.Contains("android:label=""HelloPurr""", ApplicationLine(manifest))
+        Assert.DoesNotContain("Hand", ApplicationLine(manifest))
+    End Sub
+
+    <Fact>
+    Public Sub A_finished_build_clears_the_view()
+        StartEditor()
+        File.Delete(Build("HelloPurr"))
+
+        Assert.True(Pump(Function() editor.LBL_manifest_date.Text = "no manifest available"))
+        Assert.Equal("(None Available)", editor.LBL_apk_being_built.Text)
+        Assert.Equal("", editor.TEXTBOX_AndroidManifestxml.Text)
+    End Sub
+
+    <Fact>
+    Public Sub Advanced_options_widen_and_shrink_the_window()
+        StartEditor()
+
+        Raise(editor.CHK_show_advanced_options, "OnClick", EventArgs.Empty)
+        Assert.True(editor.SplitContainer1.Panel2.Visible)
+        Assert.Equal(1033, editor.Width)
+
+        Raise(editor.CHK_show_advanced_options, "OnClick", EventArgs.Empty)
+        Assert.False(editor.SplitContainer1.Panel2.Visible)
+        Assert.Equal(editor.MinimumSize, editor.Size)
+    End Sub
+
+    <Fact>
+    Public Sub Options_are_stored_on_close_and_restored_on_load()
+        StartEditor()
+        editor.LISTBOX_theme_name.SelectedIndex = 2
+        editor.OPTBTN_theme_show_titlebar.PerformClick()
+        Raise(editor.CHKBOX_allow_debug, "OnClick", EventArgs.Empty)
+        Raise(editor.CHKBOX_large_display_support, "OnClick", EventArgs.Empty)
+        editor.BTN_notification_sound.PerformClick()
+        editor.Close()
+
+        Assert.Equal(3, settings.OPTBTN_theme_titlebar)
+        Assert.Equal(2, settings.LISTBOX_theme_name_SelectedIndex)
+        Assert.True(settings.CHKBOX_allow_debug)
+        Assert.False(settings.CHKBOX_large_display_support)
+        Assert.False(settings.BTN_notification_sound)
+        Assert.Equal("False", settings.First_time_used_software)
+
+        StartEditor()
+        Assert.Equal(2, editor.LISTBOX_theme_name.SelectedIndex)
+        Assert.True(editor.OPTBTN_theme_show_titlebar.Checked)
+        Assert.True(editor.CHKBOX_allow_debug.Checked)
+        Assert.False(editor.CHKBOX_large_display_support.Checked)
+        Assert.False(editor.BTN_notification_sound.Checked)
     End Sub
 End Class
