@@ -6,6 +6,7 @@ Public Class FRM_Manifest_editor
 
     Private Sub Timer2_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Timer2.Tick
         If IO.Directory.Exists(LBL_APK_build_location.Text) And Trim(LBL_APK_build_location.Text) <> "" Then
+            Dim last_location = Andriodmanifestxml_location_LBL.Text
             For Each item As String In System.IO.Directory.GetDirectories(LBL_APK_build_location.Text)
                 ' Each subfolder of the build location is checked every second, since the designer
                 ' sets the interval to 1000. When several hold a manifest, the last one listed
@@ -14,6 +15,8 @@ Public Class FRM_Manifest_editor
                     Andriodmanifestxml_location_LBL.Text = item & "\build\androidmanifest.xml"
                 End If
             Next
+            ' A manifest that wins from another folder is a new build, read like the first.
+            If Andriodmanifestxml_location_LBL.Text <> last_location Then mfile_found = False
             If Not System.IO.File.Exists(Andriodmanifestxml_location_LBL.Text) Then
                 ' mfile_found works as an edge latch. The complete sound plays once when a
                 ' manifest disappears, and the drop sound plays once when one appears. Nothing
@@ -103,7 +106,7 @@ Public Class FRM_Manifest_editor
         If Trim(TEXTBOX_app_label.Text) = "" Then
             manifest_changeSTR4 = "android:label='" & LBL_apk_being_built.Text & "' "
         Else
-            manifest_changeSTR4 = "android:label='" & TEXTBOX_app_label.Text & "' "
+            manifest_changeSTR4 = "android:label='" & System.Security.SecurityElement.Escape(TEXTBOX_app_label.Text) & "' "
         End If
         If CHKBOX_allow_debug.Checked Then
             manifest_changeSTR1 = "android:debuggable='true' "
@@ -147,7 +150,7 @@ Public Class FRM_Manifest_editor
         Loop
         FileClose(1)
         FileOpen(1, Andriodmanifestxml_location_LBL.Text, OpenMode.Output)
-        PrintLine(1, NEW_DATA)
+        Print(1, NEW_DATA)
         FileClose(1)
         ' Stored so that Timer2_Tick can restore this label the next time the same APK is built.
         My.Settings.APK_name = LBL_apk_being_built.Text
@@ -283,7 +286,7 @@ Public Class FRM_Manifest_editor
     Private Sub BTN_update_manifest_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BTN_update_manifest.Click, PictureBox2.Click
         If mfile_found = True Then
             FileOpen(1, Andriodmanifestxml_location_LBL.Text, OpenMode.Output)
-            PrintLine(1, TEXTBOX_AndroidManifestxml.Text)
+            Print(1, TEXTBOX_AndroidManifestxml.Text)
             FileClose(1)
             PROC_read_manifest_file()
         End If

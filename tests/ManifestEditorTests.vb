@@ -142,7 +142,13 @@ Public Class ManifestEditorTests
 
         File.Delete(manifest)
         Assert.True(Pump(Function() editor.LBL_apk_being_built.Text = "(None Available)"))
-        Assert.Contains("android:label=""Other""", ApplicationLine(Build("Other")))
+        manifest = Build("Other")
+        Assert.Contains("android:label=""Other""", ApplicationLine(manifest))
+
+        editor.TEXTBOX_app_label.Text = "Tom's ""Purr"" & <Co>"
+        Raise(editor.TEXTBOX_app_label, "OnKeyPress", enter)
+        Dim label = XDocument.Load(manifest).Root.Element("application").Attribute(XName.Get("label", "http://schemas.android.com/apk/res/android"))
+        Assert.Equal("Tom's ""Purr"" & <Co>", label.Value)
     End Sub
 
     <Fact>
