@@ -40,10 +40,10 @@ Public Class FRM_Manifest_editor
                 Do While Not EOF(1)                                                 ' Loop until end of file.
                     Dim M_line = LineInput(1)                                              ' Read line into variable.
                     If M_line.contains("package=""appinventor.") Then
-                        Dim listofstuff() As String = Split(M_line, """")        ' package="appinventor.app_admin.todolist.Screen1"
-                        listofstuff = Split(listofstuff(3), ".")      ' appinventor.app_admin.todolist.Screen1"
-                        LBL_apk_being_built.Text = listofstuff(2)
-                        TEXTBOX_app_label.Text = listofstuff(2)
+                        Dim package_parts() As String = Split(M_line, """")        ' package="appinventor.app_admin.todolist.Screen1"
+                        package_parts = Split(package_parts(3), ".")      ' appinventor.app_admin.todolist.Screen1"
+                        LBL_apk_being_built.Text = package_parts(2)
+                        TEXTBOX_app_label.Text = package_parts(2)
                     End If
                 Loop
                 FileClose(1)
@@ -84,10 +84,10 @@ Public Class FRM_Manifest_editor
                 Do While Not EOF(1)                                                 ' Loop until end of file.
                     Dim M_line = LineInput(1)                                              ' Read line into variable.
                     If M_line.contains("package=""appinventor.") Then
-                        Dim listofstuff() As String = Split(M_line, """")        ' package="appinventor.app_admin.todolist.Screen1"
-                        listofstuff = Split(listofstuff(3), ".")      ' appinventor.app_admin.todolist.Screen1"
-                        LBL_apk_being_built.Text = listofstuff(2)
-                        TEXTBOX_app_label.Text = listofstuff(2)
+                        Dim package_parts() As String = Split(M_line, """")        ' package="appinventor.app_admin.todolist.Screen1"
+                        package_parts = Split(package_parts(3), ".")      ' appinventor.app_admin.todolist.Screen1"
+                        LBL_apk_being_built.Text = package_parts(2)
+                        TEXTBOX_app_label.Text = package_parts(2)
                     End If
                 Loop
                 FileClose(1)
@@ -99,34 +99,34 @@ Public Class FRM_Manifest_editor
         End If
     End Sub
     Private Sub PROC_read_manifest_file()
-        Dim manifest_changeSTR1 = ""
-        Dim manifest_changeSTR2 = ""
-        Dim manifest_changeSTR3 = ""
-        Dim manifest_changeSTR4 = ""
+        Dim manifest_change_debuggable = ""
+        Dim manifest_change_theme = ""
+        Dim manifest_change_supports_screens = ""
+        Dim manifest_change_label = ""
         If Trim(TEXTBOX_app_label.Text) = "" Then
-            manifest_changeSTR4 = "android:label='" & LBL_apk_being_built.Text & "' "
+            manifest_change_label = "android:label='" & LBL_apk_being_built.Text & "' "
         Else
-            manifest_changeSTR4 = "android:label='" & System.Security.SecurityElement.Escape(TEXTBOX_app_label.Text) & "' "
+            manifest_change_label = "android:label='" & System.Security.SecurityElement.Escape(TEXTBOX_app_label.Text) & "' "
         End If
         If CHKBOX_allow_debug.Checked Then
-            manifest_changeSTR1 = "android:debuggable='true' "
+            manifest_change_debuggable = "android:debuggable='true' "
         Else
-            manifest_changeSTR1 = "android:debuggable='false' "
+            manifest_change_debuggable = "android:debuggable='false' "
         End If
-        manifest_changeSTR2 = "android:theme='@android:style/Theme." & LISTBOX_theme_name.Text '' android:theme="@android:style/Theme.Black.NoTitleBar"
+        manifest_change_theme = "android:theme='@android:style/Theme." & LISTBOX_theme_name.Text '' android:theme="@android:style/Theme.Black.NoTitleBar"
         If OPTBTN_theme_notitlebar.Checked Then
-            manifest_changeSTR2 = manifest_changeSTR2 & ".NoTitleBar' "
+            manifest_change_theme = manifest_change_theme & ".NoTitleBar' "
         End If
         If OPTBTN_theme_notitlebar_fullscreen.Checked Then
-            manifest_changeSTR2 = manifest_changeSTR2 & ".NoTitleBar.Fullscreen' "
+            manifest_change_theme = manifest_change_theme & ".NoTitleBar.Fullscreen' "
         End If
         If OPTBTN_theme_show_titlebar.Checked Then
-            manifest_changeSTR2 = manifest_changeSTR2 & "' "
+            manifest_change_theme = manifest_change_theme & "' "
         End If
         If CHKBOX_large_display_support.Checked Then
-            manifest_changeSTR3 = "  <supports-screens android:resizeable='false' android:smallScreens='true' android:normalScreens='true' android:largeScreens='true' android:anyDensity='false' />" & vbCrLf
+            manifest_change_supports_screens = "  <supports-screens android:resizeable='false' android:smallScreens='true' android:normalScreens='true' android:largeScreens='true' android:anyDensity='false' />" & vbCrLf
         Else
-            manifest_changeSTR3 = ""
+            manifest_change_supports_screens = ""
         End If
         Dim data_line
         Dim NEW_DATA = ""
@@ -140,8 +140,8 @@ Public Class FRM_Manifest_editor
             ' The whole application line is rebuilt from the current options. Any other attribute
             ' it held is dropped, and the icon is always written as @drawable/ya.
             If data_line.Contains("<application") Then
-                data_line = manifest_changeSTR3
-                data_line = data_line & "  <application " & manifest_changeSTR1 & manifest_changeSTR4 & manifest_changeSTR2 & "android:icon='@drawable/ya' >"
+                data_line = manifest_change_supports_screens
+                data_line = data_line & "  <application " & manifest_change_debuggable & manifest_change_label & manifest_change_theme & "android:icon='@drawable/ya' >"
                 ' The fragments are built with single quotes and turned into double quotes only
                 ' here. This keeps the string literals above readable.
                 data_line = Replace(data_line, "'", """")
@@ -163,29 +163,29 @@ Public Class FRM_Manifest_editor
         Loop
         FileClose(1)
         ' The same swap applied to the search strings, so Find matches the text now in the file.
-        manifest_changeSTR1 = Replace(manifest_changeSTR1, "'", """")
-        manifest_changeSTR2 = Replace(manifest_changeSTR2, "'", """")
-        manifest_changeSTR3 = Replace(manifest_changeSTR3, "'", """")
-        manifest_changeSTR4 = Replace(manifest_changeSTR4, "'", """")
-        TEXTBOX_AndroidManifestxml.SelectionStart = TEXTBOX_AndroidManifestxml.Find(manifest_changeSTR1)
-        TEXTBOX_AndroidManifestxml.SelectionLength = Len(manifest_changeSTR1)
+        manifest_change_debuggable = Replace(manifest_change_debuggable, "'", """")
+        manifest_change_theme = Replace(manifest_change_theme, "'", """")
+        manifest_change_supports_screens = Replace(manifest_change_supports_screens, "'", """")
+        manifest_change_label = Replace(manifest_change_label, "'", """")
+        TEXTBOX_AndroidManifestxml.SelectionStart = TEXTBOX_AndroidManifestxml.Find(manifest_change_debuggable)
+        TEXTBOX_AndroidManifestxml.SelectionLength = Len(manifest_change_debuggable)
         TEXTBOX_AndroidManifestxml.SelectionColor = CHKBOX_allow_debug.ForeColor
         TEXTBOX_AndroidManifestxml.SelectionFont = New System.Drawing.Font("Arial", 9, System.Drawing.FontStyle.Bold)
-        TEXTBOX_AndroidManifestxml.SelectionStart = TEXTBOX_AndroidManifestxml.Find(manifest_changeSTR2)
-        TEXTBOX_AndroidManifestxml.SelectionLength = Len(manifest_changeSTR2)
+        TEXTBOX_AndroidManifestxml.SelectionStart = TEXTBOX_AndroidManifestxml.Find(manifest_change_theme)
+        TEXTBOX_AndroidManifestxml.SelectionLength = Len(manifest_change_theme)
         TEXTBOX_AndroidManifestxml.SelectionColor = PNL_Theme_setup.ForeColor
         TEXTBOX_AndroidManifestxml.SelectionFont = New System.Drawing.Font("Arial", 9, System.Drawing.FontStyle.Bold)
-        If manifest_changeSTR3 <> "" Then
+        If manifest_change_supports_screens <> "" Then
             TEXTBOX_AndroidManifestxml.SelectionStart = TEXTBOX_AndroidManifestxml.Find("<supports-screens")
             ' The RichTextBox stores each line break as a single character, so the two-character
-            ' vbCrLf at the end of manifest_changeSTR3 counts as one less. The "- 1" makes the
+            ' vbCrLf at the end of manifest_change_supports_screens counts as one less. The "- 1" makes the
             ' highlight end at the closing "/>".
-            TEXTBOX_AndroidManifestxml.SelectionLength = Len(manifest_changeSTR3) - 1
+            TEXTBOX_AndroidManifestxml.SelectionLength = Len(manifest_change_supports_screens) - 1
             TEXTBOX_AndroidManifestxml.SelectionColor = CHKBOX_large_display_support.ForeColor
             TEXTBOX_AndroidManifestxml.SelectionFont = New System.Drawing.Font("Arial", 9, System.Drawing.FontStyle.Bold)
         End If
-        TEXTBOX_AndroidManifestxml.SelectionStart = TEXTBOX_AndroidManifestxml.Find(manifest_changeSTR4)
-        TEXTBOX_AndroidManifestxml.SelectionLength = Len(manifest_changeSTR4)
+        TEXTBOX_AndroidManifestxml.SelectionStart = TEXTBOX_AndroidManifestxml.Find(manifest_change_label)
+        TEXTBOX_AndroidManifestxml.SelectionLength = Len(manifest_change_label)
         TEXTBOX_AndroidManifestxml.SelectionColor = TEXTBOX_app_label.ForeColor
         TEXTBOX_AndroidManifestxml.SelectionFont = New System.Drawing.Font("Arial", 9, System.Drawing.FontStyle.Bold)
         ' Reloading the text fired TextChanged on both boxes while mfile_found was True. Hiding
