@@ -65,7 +65,7 @@ Public Class FRM_Manifest_editor
             Dim Mfiles() As System.IO.FileInfo
             Mfiles = MDI.GetFiles("AndroidManifest.xml", System.IO.SearchOption.AllDirectories)
             If UBound(Mfiles) = -1 Then
-                'R4,No file found andriodmanifestxml_location_LBL is set..., 
+                'No file found andriodmanifestxml_location_LBL is set..., 
                 If mfile_found = True And BTN_notification_sound.Checked Then My.Computer.Audio.Play(My.Resources.Complete_sound, AudioPlayMode.Background)
                 LBL_manifest_date.Text = "no manifest available"
                 mfile_found = False
@@ -203,7 +203,7 @@ Public Class FRM_Manifest_editor
         If OPTBTN_theme_notitlebar.Checked Then My.Settings.OPTBTN_theme_titlebar = 1
         If OPTBTN_theme_notitlebar_fullscreen.Checked Then My.Settings.OPTBTN_theme_titlebar = 2
         If OPTBTN_theme_show_titlebar.Checked Then My.Settings.OPTBTN_theme_titlebar = 3
-        My.Settings.BTN_notification_sound = BTN_notification_sound.Checked 'Parameter 5         
+        My.Settings.BTN_notification_sound = BTN_notification_sound.Checked
         My.Settings.CHKBOX_allow_debug = CHKBOX_allow_debug.Checked
         My.Settings.CHK_show_help_screen_on_startup = BTN_show_help_on_startup.Checked
         My.Settings.CHK_show_advanced_options = CHK_show_advanced_options.Checked
@@ -235,7 +235,7 @@ Public Class FRM_Manifest_editor
             If My.Settings.OPTBTN_theme_titlebar = 1 Then OPTBTN_theme_notitlebar.Checked = True
             If My.Settings.OPTBTN_theme_titlebar = 2 Then OPTBTN_theme_notitlebar_fullscreen.Checked = True
             If My.Settings.OPTBTN_theme_titlebar = 3 Then OPTBTN_theme_show_titlebar.Checked = True
-            BTN_notification_sound.Checked = My.Settings.BTN_notification_sound 'Parameter 5         
+            BTN_notification_sound.Checked = My.Settings.BTN_notification_sound
             CHKBOX_allow_debug.Checked = My.Settings.CHKBOX_allow_debug
             BTN_show_help_on_startup.Checked = My.Settings.CHK_show_help_screen_on_startup
             CHK_show_advanced_options.Checked = My.Settings.CHK_show_advanced_options
@@ -269,7 +269,7 @@ Public Class FRM_Manifest_editor
     End Sub
     Private Sub TEXTBOX_app_label_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles TEXTBOX_app_label.KeyPress
         ' Enter applies a typed label only while the update marker is showing.
-        If e.KeyChar = Chr(13) And mfile_found = True And BTN_update.Visible Then PROC_read_manifest_file()
+        If e.KeyChar = ControlChars.Cr And mfile_found = True And BTN_update.Visible Then PROC_read_manifest_file()
     End Sub
     Private Sub TEXTBOX_app_label_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles TEXTBOX_app_label.TextChanged
         ' This also fires when Timer2_Tick fills the label. PROC_read_manifest_file hides the
